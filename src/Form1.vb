@@ -435,7 +435,7 @@ Partial Class Form1
 		' The grouped checks run only when no single entry raised an alert. This group is Very
 		' Toxic, Toxic and Very Toxic to organisms (offsets 0, 1 and 9).
 		If YellowAlertOn = False And RedAlertOn = False Then
-			If (Hazards(SubstanceHazards).Q2qCalculation + Hazards(SubstanceHazards + 1).Q2qCalculation + Hazards(SubstanceHazards + 9).Q2qCalculation) / 3 > 1 Then
+			If (Hazards(SubstanceHazards).Q2qCalculation + Hazards(SubstanceHazards + 1).Q2qCalculation + Hazards(SubstanceHazards + 9).Q2qCalculation) > 1 Then
 				Hazards(SubstanceHazards).AlertType = 2
 				Hazards(SubstanceHazards + 1).AlertType = 2
 				Hazards(SubstanceHazards + 9).AlertType = 2
@@ -444,7 +444,7 @@ Partial Class Form1
 				RedAlert.Visible = True
 				RedLabel.BackColor = System.Drawing.Color.Red
 				
-			ElseIf (Hazards(SubstanceHazards).Q1qCalculation + Hazards(SubstanceHazards + 1).Q1qCalculation + Hazards(SubstanceHazards + 9).Q1qCalculation) / 3 > 1 Then
+			ElseIf (Hazards(SubstanceHazards).Q1qCalculation + Hazards(SubstanceHazards + 1).Q1qCalculation + Hazards(SubstanceHazards + 9).Q1qCalculation) > 1 Then
 				Hazards(SubstanceHazards).AlertType = 1
 				Hazards(SubstanceHazards + 1).AlertType = 1
 				Hazards(SubstanceHazards + 9).AlertType = 1
@@ -458,7 +458,7 @@ Partial Class Form1
 		If YellowAlertOn = False And RedAlertOn = False Then
 			' This group covers offsets 2 to 8: Oxidising, both Explosive entries and the three
 			' Flammable grades.
-			If (Hazards(SubstanceHazards + 2).Q2qCalculation + Hazards(SubstanceHazards + 3).Q2qCalculation + Hazards(SubstanceHazards + 4).Q2qCalculation + Hazards(SubstanceHazards + 5).Q2qCalculation + Hazards(SubstanceHazards + 6).Q2qCalculation + Hazards(SubstanceHazards + 7).Q2qCalculation + Hazards(SubstanceHazards + 8).Q2qCalculation) / 7 > 1 Then
+			If (Hazards(SubstanceHazards + 2).Q2qCalculation + Hazards(SubstanceHazards + 3).Q2qCalculation + Hazards(SubstanceHazards + 4).Q2qCalculation + Hazards(SubstanceHazards + 5).Q2qCalculation + Hazards(SubstanceHazards + 6).Q2qCalculation + Hazards(SubstanceHazards + 7).Q2qCalculation + Hazards(SubstanceHazards + 8).Q2qCalculation) > 1 Then
 				Hazards(SubstanceHazards + 2).AlertType = 2
 				Hazards(SubstanceHazards + 3).AlertType = 2
 				Hazards(SubstanceHazards + 4).AlertType = 2
@@ -471,7 +471,7 @@ Partial Class Form1
 				RedAlert.Visible = True
 				RedLabel.BackColor = System.Drawing.Color.Red
 				
-			ElseIf (Hazards(SubstanceHazards + 2).Q1qCalculation + Hazards(SubstanceHazards + 3).Q1qCalculation + Hazards(SubstanceHazards + 4).Q1qCalculation + Hazards(SubstanceHazards + 5).Q1qCalculation + Hazards(SubstanceHazards + 6).Q1qCalculation + Hazards(SubstanceHazards + 7).Q1qCalculation + Hazards(SubstanceHazards + 8).Q1qCalculation) / 7 > 1 Then
+			ElseIf (Hazards(SubstanceHazards + 2).Q1qCalculation + Hazards(SubstanceHazards + 3).Q1qCalculation + Hazards(SubstanceHazards + 4).Q1qCalculation + Hazards(SubstanceHazards + 5).Q1qCalculation + Hazards(SubstanceHazards + 6).Q1qCalculation + Hazards(SubstanceHazards + 7).Q1qCalculation + Hazards(SubstanceHazards + 8).Q1qCalculation) > 1 Then
 				Hazards(SubstanceHazards + 2).AlertType = 1
 				Hazards(SubstanceHazards + 3).AlertType = 1
 				Hazards(SubstanceHazards + 4).AlertType = 1
