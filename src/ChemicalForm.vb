@@ -358,10 +358,10 @@ Partial Public Class ChemicalForm
 
         If VariousFunctions.ChemicalFileChanged = True Then
 
-            ' Reset before the dialog so that, unless ChemicalYesNo sets it to True, the answer
+            ' Reset before the dialog so that, unless SiteYesNo sets it to True, the answer
             ' counts as No.
             VariousFunctions.YesNoAnswer = False
-            Dim ChemicalYesNoForm As New ChemicalYesNo
+            Dim ChemicalYesNoForm As New SiteYesNo
             ChemicalYesNoForm.ShowDialog()
 
             If VariousFunctions.YesNoAnswer = True Then
