@@ -17,7 +17,7 @@ Partial Class Form1
 		CheckLicence()
 		
 		' Plant.jpg is looked up in the current working directory, not the program folder.
-		Dim Path As String = System.IO.Directory.GetCurrentDirectory & "\"
+		Dim Path As String = System.IO.Directory.GetCurrentDirectory & System.IO.Path.DirectorySeparatorChar
 		
 		PictureBox1.BackgroundImage = Image.FromFile(Path & "Plant.jpg")
 		
