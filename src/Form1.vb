@@ -63,6 +63,12 @@ Partial Class Form1
 			Key.Visible = True
 			
 			Key.Image = System.Drawing.Image.FromFile("Licence.jpg")
+			' The Licence form is shown once at the start, the same way Key_Click shows it.
+			Dim form As New Licence
+			form.ShowDialog()
+			If ValidLicence = True Then
+				Key.Visible = False
+			End If
 		End If
 	End Sub
 
