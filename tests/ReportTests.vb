@@ -6,6 +6,7 @@ Public Class ReportTests
     Private Shared ReadOnly PdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
     Public Sub New()
+        Directory.CreateDirectory(PdfFolder)
         File.WriteAllLines("Substance.sub", {"Water,,"})
         ' Toxic 60 is yellow, Oxidising 250 red, Flammable 200 counted under no alert, Flammable 50
         ' under its 2% floor.
