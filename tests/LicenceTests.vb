@@ -62,7 +62,7 @@ Public Class LicenceTests
         Dim Browser As SHDocVw.InternetExplorer = Nothing
         Dim Pictures As New List(Of Object)
         Dim Output As New StringWriter
-        Dim Console As TextWriter = System.Console.Out
+        Dim Standard As TextWriter = System.Console.Out
         System.Console.SetOut(Output)
         Try
             Dim Main As Form1 = StartAfter(0, Sub(f)
@@ -76,7 +76,7 @@ Public Class LicenceTests
             Pictures.Add(Main.PictureBox1.BackgroundImage)
             Main.Dispose()
         Finally
-            System.Console.SetOut(Console)
+            System.Console.SetOut(Standard)
         End Try
         Assert.True(Browser.Visible)
         Assert.Contains("http://www.paypal.com/", Output.ToString())
