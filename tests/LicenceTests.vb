@@ -4,12 +4,7 @@ Public Class LicenceTests
     Private Shared Function StartAfter(ByVal Runs As Integer, ByVal Answer As Action(Of Licence)) As Form1
         FreshFolder()
         File.WriteAllText("Control.dat", """" & EncryptString("This is the control file for the Hazard Tracking System, version 1." & Runs & ".") & """" & vbCrLf)
-        Dim Main As New Form1
-        Using Answers As New Dialogs
-            Answers.Form(Of Licence)(Answer)
-            Main.Show()
-        End Using
-        Return Main
+        Return ShowMain(Answer)
     End Function
 
     <Fact>

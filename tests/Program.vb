@@ -16,9 +16,14 @@ Friend Module Program
     ''' <summary>Shows the main form in a fresh folder, leaving the licence reminder by its return button.</summary>
     Public Function Start() As Form1
         FreshFolder()
+        Return ShowMain(Sub(f) f.ReturnBack.PerformClick())
+    End Function
+
+    ''' <summary>Shows the main form in the current folder, answering the licence reminder with the given action.</summary>
+    Public Function ShowMain(ByVal Reminder As Action(Of Licence)) As Form1
         Dim Main As New Form1
         Using Answers As New Dialogs
-            Answers.Form(Of Licence)(Sub(f) f.ReturnBack.PerformClick())
+            Answers.Form(Of Licence)(Reminder)
             Main.Show()
         End Using
         Return Main

@@ -24,7 +24,7 @@ Public Class ReportTests
 
     ''' <summary>Shows a report through its menu item or button, then saves and prints it from its own
     ''' buttons; returns the screen text, the saved file and the printed pages' text.</summary>
-    Private Function Report(Of T As Form)(ByVal Open As MenuItem, ByVal Button As Button, ByVal SaveAs As String, ByVal Print As Boolean) As String()
+    Private Function Report(Of T As Form)(ByVal Open As Action, ByVal SaveAs As String, ByVal Print As Boolean) As String()
         Dim Shown As String = Nothing
         Dim Since As Date = Date.Now
         Using Answers As New Dialogs
@@ -34,7 +34,7 @@ Public Class ReportTests
                                    DirectCast(f.Controls("PrintButton"), Button).PerformClick()
                                    DirectCast(f.Controls("Button1"), Button).PerformClick()
                                End Sub).FileName(SaveAs).Print(Print)
-            If Open IsNot Nothing Then Open.PerformClick() Else Button.PerformClick()
+            Open()
         End Using
         Return {Shown, If(SaveAs Is Nothing, Nothing, File.ReadAllText(SaveAs)), If(Print, Printed(Since), Nothing)}
     End Function
@@ -58,7 +58,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub HazardReportShowsSavesAndPrintsTheRegulatedHazards()
-        For Each Text As String In Report(Of HazardReport)(Main.HazardReport, Nothing, Path.GetFullPath("hazards.txt"), True)
+        For Each Text As String In Report(Of HazardReport)(AddressOf Main.HazardReport.PerformClick, Path.GetFullPath("hazards.txt"), True)
             Assert.Matches("(?s)Regulations 1 - 6.*Toxic.*Tank Y.*Regulations 1 - 14.*Oxidising.*Tank R", Text)
             Assert.DoesNotContain("Flammable", Text)
         Next
@@ -66,7 +66,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub OnSiteReportShowsSavesAndPrintsEveryCountedHazard()
-        For Each Text As String In Report(Of OnSiteReport)(Main.OnSiteReport, Nothing, Path.GetFullPath("onsite.txt"), True)
+        For Each Text As String In Report(Of OnSiteReport)(AddressOf Main.OnSiteReport.PerformClick, Path.GetFullPath("onsite.txt"), True)
             Assert.Matches("(?s)not required.*Flammable.*Tank G.*Regulations 1 - 6.*Toxic.*Tank Y.*Regulations 1 - 14.*Oxidising.*Tank R", Text)
             Assert.DoesNotContain("Tank F", Text)
         Next
@@ -74,7 +74,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub YellowAlertShowsSavesAndPrintsOnlyTheYellowHazards()
-        For Each Text As String In Report(Of YellowAlertDisplay)(Nothing, Main.YellowAlert, Path.GetFullPath("yellow.txt"), True)
+        For Each Text As String In Report(Of YellowAlertDisplay)(AddressOf Main.YellowAlert.PerformClick, Path.GetFullPath("yellow.txt"), True)
             Assert.Matches("(?s)Toxic.*Tank Y", Text)
             Assert.DoesNotContain("Tank R", Text)
             Assert.DoesNotContain("Tank G", Text)
@@ -83,7 +83,7 @@ Public Class ReportTests
 
     <Fact>
     Public Sub RedAlertShowsSavesAndPrintsOnlyTheRedHazards()
-        For Each Text As String In Report(Of RedAlertDisplay)(Nothing, Main.RedAlert, Path.GetFullPath("red.txt"), True)
+        For Each Text As String In Report(Of RedAlertDisplay)(AddressOf Main.RedAlert.PerformClick, Path.GetFullPath("red.txt"), True)
             Assert.Matches("(?s)Oxidising.*Tank R", Text)
             Assert.DoesNotContain("Tank Y", Text)
             Assert.DoesNotContain("Tank G", Text)
@@ -93,8 +93,8 @@ Public Class ReportTests
     <Fact>
     Public Sub LongReportPrintsItsSecondPageAndPrintsAgainFromTheTop()
         Calculate(Enumerable.Range(0, 100).Select(Function(i) "Tank " & i & ",0,5,01-01-05,," & If(i < 50, 2, 3) & ",0").ToArray())
-        Dim First As String = Report(Of RedAlertDisplay)(Nothing, Main.RedAlert, Nothing, True)(2)
-        Dim Again As String = Report(Of RedAlertDisplay)(Nothing, Main.RedAlert, Nothing, True)(2)
+        Dim First As String = Report(Of RedAlertDisplay)(AddressOf Main.RedAlert.PerformClick, Nothing, True)(2)
+        Dim Again As String = Report(Of RedAlertDisplay)(AddressOf Main.RedAlert.PerformClick, Nothing, True)(2)
         Dim Pages As String() = First.Split(ControlChars.FormFeed).Where(Function(p) p.Trim() <> "").ToArray()
         Assert.Equal(2, Pages.Length)
         Assert.Matches("(?s)Toxic.*Tank 0 ", Pages(0))
@@ -105,7 +105,7 @@ Public Class ReportTests
     <Fact>
     Public Sub CancellingSaveOrPrintWritesAndPrintsNothing()
         Dim Since As Date = Date.Now
-        Report(Of YellowAlertDisplay)(Nothing, Main.YellowAlert, Nothing, False)
+        Report(Of YellowAlertDisplay)(AddressOf Main.YellowAlert.PerformClick, Nothing, False)
         Threading.Thread.Sleep(3000)
         Assert.Empty(Directory.GetFiles(".", "*.txt"))
         Assert.Empty(New DirectoryInfo(PdfFolder).GetFiles("*.pdf").Where(Function(p) p.LastWriteTime >= Since))
