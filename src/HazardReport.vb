@@ -2,7 +2,7 @@ Public Class HazardReport
     Inherits System.Windows.Forms.Form
     Private PrintPageSettings As New System.Drawing.Printing.PageSettings
     Private StringToPrint As String
-    Dim PrintFont As New System.Drawing.Font("Ariel", 8)
+    Dim PrintFont As New System.Drawing.Font("Arial", 8)
     Private LineOfText As String
 
     Private Sub HazardReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -11,7 +11,7 @@ Public Class OnSiteReport
     ' Declare string to hold text to print.
     Dim StringToPrint As String
     ' Declare font to use for printing text.
-    Dim PrintFont As Font = New Font("Ariel", 8)
+    Dim PrintFont As Font = New Font("Arial", 8)
 
     ''' <summary>
     ''' Holds the most recent Save or Print text. PrintPage uses it to reset StringToPrint after the

@@ -17,7 +17,7 @@ Public Class RedAlertDisplay
 
     Private PrintPageSettings As New PageSettings
     Private StringToPrint As String
-    Private PrintFont As New Font("Ariel", 8)
+    Private PrintFont As New Font("Arial", 8)
 #End Region
 
     Private LineOfText As String

@@ -131,8 +131,8 @@ Module VariousFunctions
                 iYear = CInt(strYear)
                 ' The two-digit year must be 04 to 99.
                 If iYear < 4 Or iYear > 99 Then ValidDate = False
-                If iMonth > 12 Then ValidDate = False
-                If iDay > 31 Then ValidDate = False
+                If iMonth < 1 Or iMonth > 12 Then ValidDate = False
+                If iDay < 1 Or iDay > 31 Then ValidDate = False
                 If iMonth = 2 Then
                     If iDay > 29 Then
                         ValidDate = False

@@ -8,7 +8,7 @@ Public Class YellowAlertDisplay
     'Printing variables
     Dim PrintPageSettings As New PageSettings
     Dim StringToPrint As String
-    Dim PrintFont As New Font("Ariel", 8)
+    Dim PrintFont As New Font("Arial", 8)
     Dim LineOfText As String
 
 #End Region

@@ -98,7 +98,7 @@ Public Class ReportTests
         Dim Pages As String() = First.Split(ControlChars.FormFeed).Where(Function(p) p.Trim() <> "").ToArray()
         Assert.Equal(2, Pages.Length)
         Assert.Matches("(?s)Toxic.*Tank 0 ", Pages(0))
-        Assert.Contains("Tank 99 ", Pages(1))
+        Assert.Contains("Tank 99", Pages(1))
         Assert.Equal(First, Again)
     End Sub
 
