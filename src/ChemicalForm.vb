@@ -290,13 +290,13 @@ Partial Public Class ChemicalForm
     Private Sub ChemicalForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' This form is loaded.
 
-        StartRow = 5
+        StartRow = ExtraChemicals
 
         ' Set the visibility of the page down arrow.
         UpArrow.Visible = True
         ' Load starts the window at index 5. This test uses NoOfChemicals, while the arrow clicks
         ' test ChemicalUpperBoundry.
-        If VariousFunctions.NoOfChemicals > 15 Then
+        If VariousFunctions.NoOfChemicals > PageSize Then
             DownArrow.Visible = True
         Else
             DownArrow.Visible = False
@@ -318,7 +318,7 @@ Partial Public Class ChemicalForm
         ' The last box shows index StartRow + 14, so the arrow hides once that reaches
         ' ChemicalUpperBoundry. With a bound of 30 it hides when StartRow becomes 16, showing rows
         ' 16 to 30.
-        If StartRow + 15 > VariousFunctions.ChemicalUpperBoundry Then
+        If StartRow + PageSize > VariousFunctions.ChemicalUpperBoundry Then
             DownArrow.Visible = False
         End If
 

@@ -196,7 +196,7 @@ Partial Class Form1
 				
 				' Consignment records start at index 5, so records 5 to NoOfConsignments + 4 are
 				' written.
-				For I As Integer = 5 To NoOfConsignments + 5 - 1
+				For I As Integer = ExtraConsignments To NoOfConsignments + ExtraConsignments - 1
 					Dim NewString As String = SiteContents(I).strConsignment
 					NewString = NewString & "," & SiteContents(I).strChemical
 					NewString = NewString & "," & SiteContents(I).strQuantity
@@ -234,14 +234,14 @@ Partial Class Form1
 		InitialiseAlerts()
 		
 		' Sizes the Hazards array to hold 14 more elements than there are chemicals.
-		ReDim Hazards(NoOfChemicals + 14 - 1)
+		ReDim Hazards(NoOfChemicals + ToxicHazards - 1)
 		
 		' All elements in the Hazard array are initialised.
-		For I As Integer = 0 To NoOfChemicals + 14 - 1
+		For I As Integer = 0 To NoOfChemicals + ToxicHazards - 1
 			' Slot 0 holds the count and slots 1 to 50 hold the SiteContents indices of the
 			' counted consignments.
-			ReDim Hazards(I).Consignments1(50)
-			ReDim Hazards(I).Consignments2(50)
+			ReDim Hazards(I).Consignments1(MaxConsignmentsPerHazard)
+			ReDim Hazards(I).Consignments2(MaxConsignmentsPerHazard)
 			Hazards(I).ChemicalNo = 0
 			Hazards(I).Description = ""
 			Hazards(I).Quantity1 = 0
@@ -251,7 +251,7 @@ Partial Class Form1
 			Hazards(I).Limit1 = 0
 			Hazards(I).Limit2 = 0
 			Hazards(I).AlertType = 0
-			For J As Integer = 0 To 50
+			For J As Integer = 0 To MaxConsignmentsPerHazard
 				Hazards(I).Consignments1(J) = 0
 				Hazards(I).Consignments2(J) = 0
 			Next
@@ -262,7 +262,7 @@ Partial Class Form1
 		' Only substances with a positive limit in either tier get their own entry. ChemicalNo is
 		' counted down from ChemicalUpperBoundry, so it must use the same numbering as
 		' SiteContents().Chemical.
-		For I As Integer = ChemicalUpperBoundry To 5 Step -1
+		For I As Integer = ChemicalUpperBoundry To ExtraChemicals Step -1
 			If ChemicalContents(I).Quantity1 > 0 Or ChemicalContents(I).Quantity2 > 0 Then
 				Hazards(SubstanceHazards).ChemicalNo = ChemicalUpperBoundry - I
 				Hazards(SubstanceHazards).Description = ChemicalContents(I).strChemical
@@ -332,10 +332,10 @@ Partial Class Form1
 			Dim Count2 As Integer = 0
 			Dim Limit1 As Double
 			Dim Limit2 As Double
-			For J As Integer = 5 To NoOfConsignments + 5 - 1
+			For J As Integer = ExtraConsignments To NoOfConsignments + ExtraConsignments - 1
 				' Count1 < 50 stops at 50 consignments so Consignments1 never overflows; further
 				' matches are ignored.
-				If Count1 < 50 Then
+				If Count1 < MaxConsignmentsPerHazard Then
 					If Hazards(I).ChemicalNo = SiteContents(J).Chemical Then
     					' A DateOut of zero means the consignment is still on site. Otherwise it
     					' counts only while DateOut is later than today's DateYYMMDD value.
@@ -360,7 +360,7 @@ Partial Class Form1
     					End If
     				End If
     			End If
-				If Count2 < 50 Then
+				If Count2 < MaxConsignmentsPerHazard Then
 					If Hazards(I).ChemicalNo = SiteContents(J).Chemical Then
 						If SiteContents(J).DateOut = 0 Or SiteContents(J).DateOut > DateYYMMDD(GetTodaysDate()) Then
 							If Hazards(I).Limit2 > 0 Then
@@ -379,13 +379,13 @@ Partial Class Form1
 			Next
 		Next
 		
-		For I As Integer = SubstanceHazards To SubstanceHazards + 14 - 1
+		For I As Integer = SubstanceHazards To SubstanceHazards + ToxicHazards - 1
 			Dim Count1 As Integer = 0
 			Dim Count2 As Integer = 0
 			Dim Limit1 As Double
 			Dim Limit2 As Double
-			For J As Integer = 5 To NoOfConsignments + 5 - 1
-				If Count1 < 50 Then
+			For J As Integer = ExtraConsignments To NoOfConsignments + ExtraConsignments - 1
+				If Count1 < MaxConsignmentsPerHazard Then
 					If Hazards(I).ChemicalNo = SiteContents(J).Hazard Then
 						If SiteContents(J).DateOut = 0 Or SiteContents(J).DateOut > DateYYMMDD(GetTodaysDate()) Then
 							If Hazards(I).Limit1 > 0 Then
@@ -401,7 +401,7 @@ Partial Class Form1
 						End If
 					End If
 				End If
-				If Count2 < 50 Then
+				If Count2 < MaxConsignmentsPerHazard Then
 					If Hazards(I).ChemicalNo = SiteContents(J).Hazard Then
 						If SiteContents(J).DateOut = 0 Or SiteContents(J).DateOut > DateYYMMDD(GetTodaysDate()) Then
 							If Hazards(I).Limit2 > 0 Then
@@ -420,7 +420,7 @@ Partial Class Form1
 			Next
 		Next
 		
-		For I As Integer = 0 To SubstanceHazards + 14 - 1
+		For I As Integer = 0 To SubstanceHazards + ToxicHazards - 1
 			' Red is tested first, so an entry over both tiers gets AlertType 2 only. Different
 			' entries can turn on both the red and yellow indicators.
 			If Hazards(I).Limit2 > 0 And Hazards(I).Q2qCalculation > 1 Then

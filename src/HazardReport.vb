@@ -16,7 +16,7 @@ Public Class HazardReport
         TextBox1.Text = vbCrLf & vbCrLf & "Regulations 1 - 6 are required for the following: -" & vbCrLf & vbCrLf
 
         ' This covers indexes 0 to SubstanceHazards + 13 of Hazards.
-        For i = 0 To SubstanceHazards + 14 - 1
+        For i = 0 To SubstanceHazards + ToxicHazards - 1
             ' And evaluates both sides, so Consignments1(0) is read for every entry, not only
             ' those with AlertType 1. Element 0 holds the consignment count, and elements 1 to
             ' that count are indexes into SiteContents.
@@ -38,7 +38,7 @@ Public Class HazardReport
             End If
         Next i
         TextBox1.Text = TextBox1.Text & vbCrLf & vbCrLf & "Regulations 1 - 14 are required for the following: -" & vbCrLf & vbCrLf
-        For i = 0 To SubstanceHazards + 14 - 1
+        For i = 0 To SubstanceHazards + ToxicHazards - 1
             ' Only entries with AlertType 2 and at least one consignment are listed. Quantity2 and
             ' Consignments2 are used here instead of the first set.
             If Hazards(i).AlertType = 2 And Hazards(i).Consignments2(0) > 0 Then
@@ -81,7 +81,7 @@ Public Class HazardReport
                 LineOfText = LineOfText & "Substance" & vbTab & vbTab & vbTab & vbTab & vbTab & "Quantity" & vbTab & vbTab & "Consignments" & vbTab & vbTab & "Quantity" & vbCrLf
                 LineOfText = LineOfText & "________" & vbTab & vbTab & vbTab & vbTab & vbTab & "_______" & vbTab & vbTab & "___________" & vbTab & vbTab & "_______" & vbCrLf & vbCrLf
                 LineOfText = LineOfText & "Regulations 1 - 6 are required for the following: -" & vbCrLf & vbCrLf
-                For i = 0 To SubstanceHazards + 14 - 1
+                For i = 0 To SubstanceHazards + ToxicHazards - 1
                     If Hazards(i).AlertType = 1 And Hazards(i).Consignments1(0) > 0 Then
                         ColumnText = AlignColumn(1, Hazards(i).Description)
                         LineOfText = LineOfText & ColumnText & vbTab
@@ -100,7 +100,7 @@ Public Class HazardReport
                     End If
                 Next i
                 LineOfText = LineOfText & vbCrLf & vbCrLf & "Regulations 1 - 14 are required for the following: -" & vbCrLf & vbCrLf
-                For i = 0 To SubstanceHazards + 14 - 1
+                For i = 0 To SubstanceHazards + ToxicHazards - 1
                     If Hazards(i).AlertType = 2 And Hazards(i).Consignments2(0) > 0 Then
                         ColumnText = AlignColumn(1, Hazards(i).Description)
                         LineOfText = LineOfText & ColumnText & vbTab
@@ -139,7 +139,7 @@ Public Class HazardReport
         LineOfText = LineOfText & "Substance" & space & space & space & space & space & "   Quantity" & space & "     Consignments" & space & space & "Quantity" & vbCrLf
         LineOfText = LineOfText & "________" & space & space & space & space & space & "     ______" & space & "      ___________" & space & space & "_______" & vbCrLf & vbCrLf
         LineOfText = LineOfText & "Regulations 1 - 6 Required" & vbCrLf & vbCrLf
-        For i = 0 To SubstanceHazards + 14 - 1
+        For i = 0 To SubstanceHazards + ToxicHazards - 1
             If Hazards(i).AlertType = 1 And Hazards(i).Consignments1(0) > 0 Then
                 LineOfText = LineOfText & AlignColumn(5, Hazards(i).Description) & space
                 LineOfText = LineOfText & AlignColumn(7, Hazards(i).Quantity1) & space
@@ -156,7 +156,7 @@ Public Class HazardReport
         Next i
         LineOfText = LineOfText & vbCrLf & vbCrLf
         LineOfText = LineOfText & "Regulations 1 - 14 Required" & vbCrLf & vbCrLf
-        For i = 0 To SubstanceHazards + 14 - 1
+        For i = 0 To SubstanceHazards + ToxicHazards - 1
             If Hazards(i).AlertType = 2 And Hazards(i).Consignments2(0) > 0 Then
                 LineOfText = LineOfText & AlignColumn(5, Hazards(i).Description) & space
                 LineOfText = LineOfText & AlignColumn(7, Hazards(i).Quantity2) & space

@@ -46,7 +46,7 @@ Public Class OnSiteReport
         ' Visits Hazards(0) through Hazards(SubstanceHazards + 13), so Hazards must hold at least
         ' SubstanceHazards + 14 entries. The same range is used in every section of the screen,
         ' file and print reports.
-        For ictr = 0 To SubstanceHazards + 14 - 1
+        For ictr = 0 To SubstanceHazards + ToxicHazards - 1
             ' Consignments1(0) holds the count, and entries 1 to that count hold indexes into
             ' SiteContents. A count of zero leaves the substance out. And does not short-circuit,
             ' so Consignments1 is read even when AlertType is not 0, and it must exist for every
@@ -74,7 +74,7 @@ Public Class OnSiteReport
         TextBox1.Text = TextBox1.Text + Spacer + Spacer + "Regulations 1 - 6 are required " + _
                         "for the following: -" + Spacer + Spacer
 
-        For ictr = 0 To SubstanceHazards + 14 - 1
+        For ictr = 0 To SubstanceHazards + ToxicHazards - 1
             If Hazards(ictr).AlertType = 1 And Hazards(ictr).Consignments1(0) > 0 Then
                 Line = AlignColumn(1, Hazards(ictr).Description)
                 TextBox1.Text = TextBox1.Text + Line + TabSpacer
@@ -96,7 +96,7 @@ Public Class OnSiteReport
         TextBox1.Text = TextBox1.Text + Spacer + Spacer + "Regulations 1 - 14 are required " + _
                         "for the following: -" + Spacer + Spacer
 
-        For ictr = 0 To SubstanceHazards + 14 - 1
+        For ictr = 0 To SubstanceHazards + ToxicHazards - 1
             ' The 1 - 14 group takes its total and consignment list from Quantity2 and
             ' Consignments2, not from the 1 fields used by the other two groups.
             If Hazards(ictr).AlertType = 2 And Hazards(ictr).Consignments2(0) > 0 Then
@@ -163,7 +163,7 @@ Public Class OnSiteReport
             LineOfText = LineOfText + "Regulations are not required for the following: -" + _
                           Spacer + Spacer
 
-            For ictr = 0 To SubstanceHazards + 14 - 1
+            For ictr = 0 To SubstanceHazards + ToxicHazards - 1
                 If Hazards(ictr).AlertType = 0 And Hazards(ictr).Consignments1(0) > 0 Then
                     Line = AlignColumn(1, Hazards(ictr).Description)
                     LineOfText = LineOfText + Line + TabSpacer
@@ -188,7 +188,7 @@ Public Class OnSiteReport
             LineOfText = LineOfText + Spacer + Spacer + "Regulations 1 - 6 are required " + _
                            "for the following: -" + Spacer + Spacer
 
-            For ictr = 0 To SubstanceHazards + 14 - 1
+            For ictr = 0 To SubstanceHazards + ToxicHazards - 1
                 If Hazards(ictr).AlertType = 1 And Hazards(ictr).Consignments1(0) > 0 Then
                     Line = AlignColumn(1, Hazards(ictr).Description)
                     LineOfText = LineOfText + Line + TabSpacer
@@ -211,7 +211,7 @@ Public Class OnSiteReport
             LineOfText = LineOfText + Spacer + Spacer + "Regulations 1 - 14 are required " + _
                            "for the following: -" + Spacer + Spacer
 
-            For ictr = 0 To SubstanceHazards + 14 - 1
+            For ictr = 0 To SubstanceHazards + ToxicHazards - 1
                 If Hazards(ictr).AlertType = 2 And Hazards(ictr).Consignments2(0) > 0 Then
                     Line = AlignColumn(1, Hazards(ictr).Description)
                     LineOfText = LineOfText + Line + TabSpacer
@@ -274,7 +274,7 @@ Public Class OnSiteReport
         LineOfText = LineOfText + "Regulations are not required for the following: -" + _
                       Spacer + Spacer
 
-        For ictr = 0 To SubstanceHazards + 14 - 1
+        For ictr = 0 To SubstanceHazards + ToxicHazards - 1
             If Hazards(ictr).AlertType = 0 And Hazards(ictr).Consignments1(0) > 0 Then
                 Line = AlignColumn(5, Hazards(ictr).Description)
                 LineOfText = LineOfText + Line + TabSpacer
@@ -302,7 +302,7 @@ Public Class OnSiteReport
         LineOfText = LineOfText + Spacer + Spacer + "Regulations 1 - 6 are required " + _
                        "for the following: -" + Spacer + Spacer
 
-        For ictr = 0 To SubstanceHazards + 14 - 1
+        For ictr = 0 To SubstanceHazards + ToxicHazards - 1
             If Hazards(ictr).AlertType = 1 And Hazards(ictr).Consignments1(0) > 0 Then
                 Line = AlignColumn(5, Hazards(ictr).Description)
                 LineOfText = LineOfText + Line + TabSpacer
@@ -326,7 +326,7 @@ Public Class OnSiteReport
         LineOfText = LineOfText + Spacer + Spacer + "Regulations 1 - 14 are required " + _
                        "for the following: -" + Spacer + Spacer
 
-        For ictr = 0 To SubstanceHazards + 14 - 1
+        For ictr = 0 To SubstanceHazards + ToxicHazards - 1
             If Hazards(ictr).AlertType = 2 And Hazards(ictr).Consignments2(0) > 0 Then
                 Line = AlignColumn(5, Hazards(ictr).Description)
                 LineOfText = LineOfText + Line + TabSpacer

@@ -38,7 +38,7 @@ Public Class RedAlertDisplay
         TextBox1.Text = ""
 
         ' Hazards must hold at least SubstanceHazards + 14 entries, indexed from 0.
-        For Count = 0 To (SubstanceHazards + 14 - 1)
+        For Count = 0 To (SubstanceHazards + ToxicHazards - 1)
 
             ' VB's And evaluates both sides, so Consignments2(0) is read for every entry and each
             ' Consignments2 must be non-empty. Element 0 holds the count; entries 1 to that count
@@ -111,7 +111,7 @@ Public Class RedAlertDisplay
                 LineOfText = LineOfText & "Substance" & Tab & Tab & Tab & Tab & Tab & "Quantity" & Tab & Tab & "Consignments" & Tab & Tab & "Quantity" & CRLF
                 LineOfText = LineOfText & "________" & Tab & Tab & Tab & Tab & Tab & "_______" & Tab & Tab & "___________" & Tab & Tab & "_______" & CRLF & CRLF
 
-                For Count = 0 To (SubstanceHazards + 14 - 1)
+                For Count = 0 To (SubstanceHazards + ToxicHazards - 1)
                     If (Hazards(Count).AlertType = 2 And Hazards(Count).Consignments2(0) > 0) Then
 
                         'Create the Hazard's data for saving
@@ -178,7 +178,7 @@ Public Class RedAlertDisplay
 
         LineOfText = LineOfText & "Regulations 1 - 14 Required" & CRLF & CRLF
 
-        For Count = 0 To (SubstanceHazards + 14 - 1)
+        For Count = 0 To (SubstanceHazards + ToxicHazards - 1)
             If (Hazards(Count).AlertType = 2 And Hazards(Count).Consignments2(0) > 0) Then
 
                 'Create the Hazard's data for printing

@@ -22,7 +22,7 @@ Partial Public Class SiteForm
         ' The loop counts down, so each list shows the chemicals in reverse array order, and
         ' entries below index 5 are never added. If ChemicalUpperBoundry is below 5 the loop does
         ' not run and every list stays empty.
-        For LoopCount = ChemicalUpperBoundry To 5 Step -1
+        For LoopCount = ChemicalUpperBoundry To ExtraChemicals Step -1
 
             Substance1.Items.Add(ChemicalContents(LoopCount).strChemical)
             Substance2.Items.Add(ChemicalContents(LoopCount).strChemical)
@@ -44,12 +44,12 @@ Partial Public Class SiteForm
 
         ' The window first opens at row 5 with the up arrow showing, so rows 0 to 4 can only be
         ' reached by scrolling up.
-        StartRow = 5
+        StartRow = ExtraConsignments
         UpArrow.Visible = True
 
         ' Fifteen Substance lists are on screen, so up to 15 consignments fit without scrolling
         ' down.
-        If NoOfConsignments <= 15 Then
+        If NoOfConsignments <= PageSize Then
             DownArrow.Visible = False
         Else
             DownArrow.Visible = True
@@ -70,7 +70,7 @@ Partial Public Class SiteForm
 
         ' For example, with SiteUpperBoundry 40 the arrow hides once StartRow reaches 26, since 26
         ' + 15 = 41.
-        If (StartRow + 15) > SiteUpperBoundry Then 'If DownArrow is clicked when only dataline 14 and 15 are
+        If (StartRow + PageSize) > SiteUpperBoundry Then 'If DownArrow is clicked when only dataline 14 and 15 are
             DownArrow.Visible = False 'displayed.
         End If
 

@@ -147,22 +147,22 @@ Module VariousFunctions
         End Try
     End Function
     ''' <summary>
-    ''' The upper limit 13 is ToxicHazards - 1, so the valid codes are 0 to 13.
+    ''' The valid codes are 0 to 13, one for each entry of the Hazard lists.
     ''' </summary>
     Public Function ValidHazard(ByVal strHazardNo As String) As Boolean
         Dim Hazard As Integer
         ValidHazard = True
         Hazard = CInt(strHazardNo)
-        If Hazard < 0 Or Hazard > 13 Then ValidHazard = False
+        If Hazard < 0 Or Hazard > (ToxicHazards - 1) Then ValidHazard = False
     End Function
     ''' <summary>
-    ''' The upper limit 2 is NoOfRegulations - 1, so the valid codes are 0 to 2.
+    ''' The valid codes are 0 to 2, one for each entry of the Regulations lists.
     ''' </summary>
     Public Function ValidRegulation(ByVal strRegulationNo As String) As Boolean
         Dim Regulation As Integer
         ValidRegulation = True
         Regulation = CInt(strRegulationNo)
-        If Regulation < 0 Or Regulation > 2 Then ValidRegulation = False
+        If Regulation < 0 Or Regulation > (NoOfRegulations - 1) Then ValidRegulation = False
     End Function
     ''' <summary>
     ''' Trims white space at both ends. Inner spaces are kept.
@@ -299,9 +299,9 @@ Module VariousFunctions
             ' page. For example, 3 lines give an upper bound of 5 + 3 + 12 - 1 = 19, while 20
             ' lines give 24.
             If NoOfConsignments < PageSize Then
-                SiteUpperBoundry = 5 + NoOfConsignments + (PageSize - NoOfConsignments) - 1
+                SiteUpperBoundry = ExtraConsignments + NoOfConsignments + (PageSize - NoOfConsignments) - 1
             Else
-                SiteUpperBoundry = 5 + NoOfConsignments - 1
+                SiteUpperBoundry = ExtraConsignments + NoOfConsignments - 1
             End If
             ReDim SiteContents(SiteUpperBoundry)
             For iCount = 0 To SiteUpperBoundry
@@ -323,7 +323,7 @@ Module VariousFunctions
             Next
             FileOpen(1, SiteFileName, OpenMode.Input)
             ' Slots 0 to 4 are left at their defaults, and file lines start at index 5.
-            iCount = 5
+            iCount = ExtraConsignments
             While Not EOF(1)
                 strOldLine = LineInput(1)
                 strLine = strOldLine
@@ -423,9 +423,9 @@ Module VariousFunctions
 
             ' For example, 4 substances give an upper bound of 5 + 4 + 11 - 1 = 19.
             If NoOfChemicals < PageSize Then
-                ChemicalUpperBoundry = 5 + NoOfChemicals + (PageSize - NoOfChemicals) - 1
+                ChemicalUpperBoundry = ExtraChemicals + NoOfChemicals + (PageSize - NoOfChemicals) - 1
             Else
-                ChemicalUpperBoundry = 5 + NoOfChemicals - 1
+                ChemicalUpperBoundry = ExtraChemicals + NoOfChemicals - 1
             End If
 
             ReDim ChemicalContents(ChemicalUpperBoundry)

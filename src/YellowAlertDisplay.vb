@@ -25,7 +25,7 @@ Public Class YellowAlertDisplay
 
         ' Hazards must hold at least SubstanceHazards + 14 entries, or this loop runs past the end
         ' of the array.
-        For CurrentClass = 0 To (SubstanceHazards + 14 - 1)
+        For CurrentClass = 0 To (SubstanceHazards + ToxicHazards - 1)
             ' Consignments1(0) holds the consignment count, and entries 1 to that count are
             ' indexes into SiteContents. Because And does not short-circuit, Consignments1(0) is
             ' read for every class.
@@ -75,7 +75,7 @@ Public Class YellowAlertDisplay
                 LineOfText = LineOfText & Tabs & Tabs & Tabs & Tabs & Tabs & Tabs & " Total" & ReturnOfLine        'Column Headings
                 LineOfText = LineOfText & "Substance" & Tabs & Tabs & Tabs & Tabs & Tabs & "Quantity" & Tabs & Tabs & "Consignments" & Tabs & Tabs & "Quantity" & ReturnOfLine
                 LineOfText = LineOfText & "________" & Tabs & Tabs & Tabs & Tabs & Tabs & "_______" & Tabs & Tabs & "___________" & Tabs & Tabs & "_______" & ReturnOfLine & ReturnOfLine
-                For CurrentClass = 0 To (SubstanceHazards + 14 - 1)
+                For CurrentClass = 0 To (SubstanceHazards + ToxicHazards - 1)
                     If ((Hazards(CurrentClass).AlertType = 1) And (Hazards(CurrentClass).Consignments1(0) > 0)) Then      'has a Yellow alert and has consignments so put it in the display
                         TextColumn = AlignColumn(1, Hazards(CurrentClass).Description)
                         LineOfText = LineOfText & TextColumn & Tabs
@@ -117,7 +117,7 @@ Public Class YellowAlertDisplay
         LineOfText = LineOfText & "________" & Tabs & Tabs & Tabs & Tabs & Tabs & "     ______" & Tabs & "      ___________" & Tabs & Tabs & "_______" & ReturnOfLine & ReturnOfLine
         LineOfText = LineOfText & "Regulations 1 - 6 Required" & ReturnOfLine & ReturnOfLine
 
-        For CurrentClass = 0 To (SubstanceHazards + 14 - 1)
+        For CurrentClass = 0 To (SubstanceHazards + ToxicHazards - 1)
             If ((Hazards(CurrentClass).AlertType = 1) And (Hazards(CurrentClass).Consignments1(0) > 0)) Then      'has a Yellow alert and has consignments so put it in the display
                 TextColumn = AlignColumn(5, Hazards(CurrentClass).Description)
                 LineOfText = LineOfText & TextColumn & Tabs
