@@ -368,47 +368,47 @@ Partial Public Class ChemicalForm
                 ' write any changes to Chemical file
                 Dim i As Integer
                 Dim strSub As String
-                Dim bBad As Boolean
+                Dim bValid As Boolean
 
-                ' bBad stays True only while no problem has been found. Once it turns False the
+                ' bValid stays True only while no problem has been found. Once it turns False the
                 ' remaining rows are still passed through StripSpaces but no longer checked, so
                 ' only the first problem is reported.
-                bBad = True
+                bValid = True
                 ' Every row up to ChemicalUpperBoundry is cleaned and checked, including rows not
                 ' on the page now shown.
                 For i = 0 To VariousFunctions.ChemicalUpperBoundry
                     VariousFunctions.ChemicalContents(i).strChemical = VariousFunctions.StripSpaces(VariousFunctions.ChemicalContents(i).strChemical)
                     VariousFunctions.ChemicalContents(i).strQuantity1 = VariousFunctions.StripSpaces(VariousFunctions.ChemicalContents(i).strQuantity1)
                     VariousFunctions.ChemicalContents(i).strQuantity2 = VariousFunctions.StripSpaces(VariousFunctions.ChemicalContents(i).strQuantity2)
-                    If bBad Then
+                    If bValid Then
                         ' The checks for a row run in this order, and the first one that fails
                         ' ends checking for all rows.
                         If VariousFunctions.ChemicalContents(i).strChemical.Length > 50 Then
                             MsgBox("The Substance Description must not contain more than 50 characters.")
-                            bBad = False
+                            bValid = False
                         ElseIf Not VariousFunctions.ValidQuantity(VariousFunctions.ChemicalContents(i).strQuantity1) Then
                             MsgBox("Quantity must contain a valid number or be left blank.")
-                            bBad = False
+                            bValid = False
                         ElseIf VariousFunctions.ChemicalContents(i).strQuantity1.Length > 12 Then
                             ' Length is counted in characters, so "123456789.12" is the longest
                             ' value accepted that has a point.
                             MsgBox("Quantity must not contain more than 12 digits, including the decimal point.")
-                            bBad = False
+                            bValid = False
                         ElseIf Not VariousFunctions.ValidQuantity(VariousFunctions.ChemicalContents(i).strQuantity2) Then
                             MsgBox("Quantity must contain a valid number or be left blank.")
-                            bBad = False
+                            bValid = False
                         ElseIf VariousFunctions.ChemicalContents(i).strQuantity2.Length > 12 Then
                             MsgBox("Quantity must not contain more than 12 digits, including the decimal point.")
-                            bBad = False
+                            bValid = False
                         ElseIf VariousFunctions.ChemicalContents(i).strChemical.Length = 0 And ((VariousFunctions.ChemicalContents(i).strQuantity1.Length > 0) Or (VariousFunctions.ChemicalContents(i).strQuantity2.Length > 0)) Then
                             MsgBox("A Substance Description must be given if another value has been entered.")
-                            bBad = False
+                            bValid = False
                         ElseIf VariousFunctions.ChemicalContents(i).strChemical.Length > 0 Then
                             ' Lines are written as comma-separated fields, so a comma in the
                             ' description would add a field to that line.
                             If InStr(VariousFunctions.ChemicalContents(i).strChemical, ",") > 0 Then
                                 MsgBox("The Substance Description must not contain comma's.")
-                                bBad = False
+                                bValid = False
                             End If
                         End If
                     End If
@@ -416,7 +416,7 @@ Partial Public Class ChemicalForm
 
                 ' When a check failed, DialogResult stays unset, so the form stays open with the
                 ' edits kept in ChemicalContents.
-                If bBad Then
+                If bValid Then
                     Try
                         ' OpenMode.Output replaces the whole file. The name is relative, so it
                         ' resolves against the current directory.

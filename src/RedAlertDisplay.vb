@@ -241,15 +241,15 @@ Public Class RedAlertDisplay
         ' characters can be printed per page. 
         Dim PageSize As New SizeF(e.MarginBounds.Width, _
             e.MarginBounds.Height - PrintFont.GetHeight(e.Graphics))
-        Dim PageSettings As New StringFormat()
+        Dim StringFormat As New StringFormat()
 
         ' Set the trimming value to Word because you don't want to 
         ' print only part of a word.
-        PageSettings.Trimming = StringTrimming.Word
+        StringFormat.Trimming = StringTrimming.Word
 
         ' MeasureString returns how many characters and lines will fit.
         e.Graphics.MeasureString(StringToPrint, PrintFont, _
-            PageSize, PageSettings, Chars, Lines)
+            PageSize, StringFormat, Chars, Lines)
 
         ' Determine how much of the string to print.
         CurrentString = StringToPrint.Substring(0, Chars)
@@ -257,7 +257,7 @@ Public Class RedAlertDisplay
         ' Draw the actual string using the PrintFont Font, at the location 
         ' specified on the page by the PageRectangle RectangleF.
         e.Graphics.DrawString(CurrentString, PrintFont, _
-            Brushes.Black, PageRectangle, PageSettings)
+            Brushes.Black, PageRectangle, StringFormat)
 
         ' Determine how much of the string did not print.
         If Chars < StringToPrint.Length Then

@@ -65,9 +65,9 @@ Public Class YellowAlertDisplay
 
         SaveFileDialog1.Filter = "Text (*.txt) | *.txt"
         ' If the dialog is cancelled, nothing is written.
-        Dim Savch As DialogResult = SaveFileDialog1.ShowDialog()   'retrieve file name/path
+        Dim Result As DialogResult = SaveFileDialog1.ShowDialog()   'retrieve file name/path
 
-        If Savch = DialogResult.OK Then
+        If Result = DialogResult.OK Then
             Try
                 FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
                 LineOfText = "Regulations 1 - 6 Required" & ReturnOfLine & _
