@@ -10,8 +10,6 @@ Public Class HazardReport
         ' This local hides the field of the same name, so filling the screen never changes the
         ' text that printing uses.
         Dim LineOfText As String
-        Dim vbCrLf As String = ControlChars.CrLf
-        Dim vbTab As String = ControlChars.Tab
 
         TextBox1.Text = vbCrLf & vbCrLf & "Regulations 1 - 6 are required for the following: -" & vbCrLf & vbCrLf
 
@@ -69,8 +67,6 @@ Public Class HazardReport
     Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Dim i, j As Integer
         Dim ColumnText As String
-        Dim vbCrLf As String = ControlChars.CrLf
-        Dim vbTab As String = ControlChars.Tab
 
         SaveFileDialog1.Filter = "Text (*.txt) | *.txt"
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
@@ -131,7 +127,6 @@ Public Class HazardReport
     Private Sub PrintButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButton.Click
         Dim i, j As Integer
         Dim DR As DialogResult
-        Dim vbCrLf As String = ControlChars.CrLf
         Dim space As String = "          "
 
         LineOfText = vbCrLf & vbCrLf

@@ -39,7 +39,6 @@ Public Class OnSiteReport
         Dim ictr, ictr1 As Integer
         Dim Spacer As String = vbCrLf
         Dim TabSpacer As String = vbTab
-        Dim Text As String
         TextBox1.Text = Spacer + Spacer + "Regulations are not required for the following: -" + _
                         Spacer + Spacer
 

@@ -1,6 +1,3 @@
-Imports Microsoft.VisualBasic.DateAndTime
-Imports System.Data.SqlClient
-
 Partial Public Class SiteForm
     Inherits System.Windows.Forms.Form
 

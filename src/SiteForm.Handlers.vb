@@ -1,8 +1,6 @@
 Option Strict On
 Option Explicit On 
 
-Imports Microsoft.VisualBasic.CompilerServices
-
 Partial Public Class SiteForm
     Inherits System.Windows.Forms.Form
 
@@ -169,9 +167,9 @@ Partial Public Class SiteForm
                             ContinueSave = False
 
                             'If a Consignment name is not given all other values in that dataline must be zero.
-                        ElseIf (SiteContents(LoopCount).strConsignment.Length = 0) And (DoubleType.FromString(SiteContents(LoopCount).strChemical) > 0 Or SiteContents(LoopCount).strQuantity.Length <> 0 Or _
-                        SiteContents(LoopCount).strDateIn.Length <> 0 Or SiteContents(LoopCount).strDateOut.Length <> 0 Or DoubleType.FromString(SiteContents(LoopCount).strHazard) > 0 Or _
-                         DoubleType.FromString(SiteContents(LoopCount).strRegulationApplied) > 0) Then
+                        ElseIf (SiteContents(LoopCount).strConsignment.Length = 0) And (CDbl(SiteContents(LoopCount).strChemical) > 0 Or SiteContents(LoopCount).strQuantity.Length <> 0 Or _
+                        SiteContents(LoopCount).strDateIn.Length <> 0 Or SiteContents(LoopCount).strDateOut.Length <> 0 Or CDbl(SiteContents(LoopCount).strHazard) > 0 Or _
+                         CDbl(SiteContents(LoopCount).strRegulationApplied) > 0) Then
                             MsgBox("A Substance Description must be given if another value has been entered.")
                             ContinueSave = False
                         ElseIf SiteContents(LoopCount).strDateIn.Length <> 0 And SiteContents(LoopCount).strDateOut.Length <> 0 Then
@@ -208,16 +206,16 @@ Partial Public Class SiteForm
                         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
                             ' File number 1 is shared with FileClose in both paths below. Output
                             ' mode replaces any existing file content.
-                            Microsoft.VisualBasic.FileOpen(FileNumber:=1, FileName:=SaveFileDialog1.FileName, Mode:=Microsoft.VisualBasic.OpenMode.Output)
+                            FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
 
                             SiteFileName = SaveFileDialog1.FileName
 
                             For LoopCount = 0 To SiteUpperBoundry
                                 ' Rows with nothing entered are left out. This is the same test as
                                 ' the blank-consignment check, with zero meaning no selection.
-                                If (SiteContents(LoopCount).strConsignment.Length <> 0) Or (DoubleType.FromString(SiteContents(LoopCount).strChemical) > 0) Or _
+                                If (SiteContents(LoopCount).strConsignment.Length <> 0) Or (CDbl(SiteContents(LoopCount).strChemical) > 0) Or _
                                     (SiteContents(LoopCount).strQuantity.Length <> 0) Or (SiteContents(LoopCount).strDateIn.Length <> 0) Or (SiteContents(LoopCount).strDateOut.Length <> 0) Or _
-                                    (DoubleType.FromString(SiteContents(LoopCount).strHazard) > 0) Or (DoubleType.FromString(SiteContents(LoopCount).strRegulationApplied) > 0) Then
+                                    (CDbl(SiteContents(LoopCount).strHazard) > 0) Or (CDbl(SiteContents(LoopCount).strRegulationApplied) > 0) Then
 
                                     ' Each saved line has seven comma-separated fields in this
                                     ' order: consignment, chemical, quantity, date in, date out,

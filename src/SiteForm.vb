@@ -1,8 +1,3 @@
-Imports System.Drawing.Printing
-Imports System.Data.OleDb
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Data.SqlClient
-
 Partial Public Class SiteForm
     Inherits System.Windows.Forms.Form
 

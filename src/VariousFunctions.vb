@@ -410,7 +410,7 @@ Module VariousFunctions
     ''' resolved against the current directory.
     ''' </summary>
     Public Sub ReadChemicalFile()
-        Dim iCount, iPosition2, iOffset As Object
+        Dim iCount, iPosition2, iOffset As Integer
         NoOfChemicals = 0
         Dim strLine, strOldLine As String
         Try
